@@ -1,0 +1,14 @@
+-- The table that the Pending Surgery Report reads: one row a requested surgery.
+CREATE TABLE TH_SURGERY_REQUEST (
+    RQ_SURDATE TIMESTAMP,
+    RQ_STATUS CHAR(1),
+    PT_NO VARCHAR(20),
+    PTC_PTNAME VARCHAR(100),
+    IP_NO VARCHAR(20),
+    PTN_YEARAGE NUMERIC(3),
+    PTC_SEX CHAR(1),
+    STC_DESC VARCHAR(100),
+    ANC_DESC VARCHAR(100),
+    NSC_DESC VARCHAR(100),
+    BDC_NO VARCHAR(20)
+);
