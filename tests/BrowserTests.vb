@@ -14,6 +14,7 @@ Public Class BrowserTests
         Seed(Day("10/03/2033"), Day("17/03/2033"), (Day("12/03/2033 09:00"), "A", "B1"))
         Using browser As New ChromeDriver(ChromeDriverService.CreateDefaultService("/usr/bin", "chromedriver"), options)
             Dim wait As New WebDriverWait(browser, TimeSpan.FromSeconds(10))
+            wait.IgnoreExceptionTypes(GetType(StaleElementReferenceException))
             browser.Navigate().GoToUrl(ReportUrl)
             browser.FindElement(By.Name("UserName")).SendKeys("nurse" & Keys.Enter)
 
