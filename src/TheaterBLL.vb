@@ -4,7 +4,7 @@ Imports System.Data.Common
 Namespace Cylaza.Sysatro.CAS.Domain
     Public Class TheaterBLL
 
-        ' The surgeries requested and not yet done; the filter begins with "and".
+        ' The surgery requests that the filter selects; the filter begins with "and".
         Public Function GetSurgeryPendingReportData(filter As String) As DataTable
             Dim setting = ConfigurationManager.ConnectionStrings("Theatre")
             Dim factory = DbProviderFactories.GetFactory(setting.ProviderName)
