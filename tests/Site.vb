@@ -42,7 +42,7 @@ Module Site
         End Using
     End Sub
 
-    ' A browser's cookies, signed in through the sign-in stand-in; answers the report's page.
+    ' Signs the client in through the sign-in stand-in and returns the report's page it lands on.
     Function SignIn(client As HttpClient) As String
         Dim response = client.PostAsync(BaseUrl & "/SignIn.aspx?ReturnUrl=" & Uri.EscapeDataString("/Theatre/PendingSurgeryReport.aspx"),
                                         New FormUrlEncodedContent(New Dictionary(Of String, String) From {{"UserName", "nurse"}})).Result
