@@ -35,10 +35,12 @@ Partial Public Class PendingSurgeryReport
         Dim _FDate As DateTime
         Dim _ToDate As DateTime
         If (_genFn.ConvertToDate(txtFdate.Value.Trim, _FDate, "dd/MM/yyyy")) = False Then
-            Throw New Exception("invalid From Date")
+            _genFn.RunScript(Me, "ShowError('Warning','invalid From Date');", True)
+            Exit Sub
         End If
         If (_genFn.ConvertToDate(txtTdate.Value.Trim, _ToDate, "dd/MM/yyyy")) = False Then
-            Throw New Exception("invalid To Date")
+            _genFn.RunScript(Me, "ShowError('Warning','invalid To Date');", True)
+            Exit Sub
         End If
         ' The warning does not stop the query. A reversed BETWEEN matches no rows, so the grid
         ' binds empty.

@@ -38,12 +38,12 @@ Public Class ReportTests
     End Sub
 
     <Fact>
-    Sub UnparsableDateEndsInError()
+    Sub UnparsableOrEmptyDateWarns()
         Dim page = SignIn(client)
-        For Each dates In {({"31/02/2031", "10/03/2031"}, "invalid From Date"), ({"10/03/2031", "2031-03-17"}, "invalid To Date")}
+        For Each dates In {({"", "10/03/2031"}, "invalid From Date"), ({"10/03/2031", "2031-03-17"}, "invalid To Date")}
             Dim response = Search(client, page, dates.Item1(0), dates.Item1(1))
-            Assert.Equal(HttpStatusCode.InternalServerError, response.StatusCode)
-            Assert.Contains(dates.Item2, response.Content.ReadAsStringAsync().Result)
+            Assert.Equal(HttpStatusCode.OK, response.StatusCode)
+            Assert.Contains($"ShowError('Warning','{dates.Item2}');", response.Content.ReadAsStringAsync().Result)
         Next
     End Sub
 
