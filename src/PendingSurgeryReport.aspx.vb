@@ -30,7 +30,7 @@ Partial Public Class PendingSurgeryReport
     End Sub
     Public Sub fillReportData()
         Dim _TheatreBLL As New TheaterBLL
-        Dim _DtAnalysisCount As New DataTable
+        Dim _DtReportData As New DataTable
         Dim _Filter As String
         Dim _FDate As DateTime
         Dim _ToDate As DateTime
@@ -52,8 +52,8 @@ Partial Public Class PendingSurgeryReport
         ' counts in full. NVL makes a null status 'N', which is excluded.
         _Filter = "          and trunc(RQ_SURDATE) between to_date('" + _FDate.ToString("dd/MM/yyyy", CultureInfo.InvariantCulture) + "','dd/MM/yyyy') and to_date('" + _ToDate.ToString("dd/MM/yyyy", CultureInfo.InvariantCulture) + "','dd/MM/yyyy')   " _
             + "       AND NVL (RQ_STATUS, 'N') IN ('A', 'R')"
-        _DtAnalysisCount = _TheatreBLL.GetSurgeryPendingReportData(_Filter)
-        grdBagStatus.DataSource = _DtAnalysisCount
+        _DtReportData = _TheatreBLL.GetSurgeryPendingReportData(_Filter)
+        grdBagStatus.DataSource = _DtReportData
         grdBagStatus.DataBind()
     End Sub
 
