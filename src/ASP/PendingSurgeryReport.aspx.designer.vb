@@ -445,8 +445,6 @@ Public Class theatre_pendingsurgeryreport_aspx
     Private Sub __BuildControl__control12(ByVal __ctrl As DataControlFieldCollection)
         Dim numberField As TemplateField = Me.__BuildControl__control13()
         __ctrl.Add(numberField)
-        Dim stationField As BoundField
-        Dim bedField As BoundField
         Dim dateField As BoundField = Me.__BuildControl__control16()
         __ctrl.Add(dateField)
         Dim patientNoField As BoundField = Me.__BuildControl__control17()
@@ -463,9 +461,9 @@ Public Class theatre_pendingsurgeryreport_aspx
         __ctrl.Add(surgeryField)
         Dim anesthesiaField As BoundField = Me.__BuildControl__control35()
         __ctrl.Add(anesthesiaField)
-        stationField = Me.__BuildControl__control38()
+        Dim stationField As BoundField = Me.__BuildControl__control38()
         __ctrl.Add(stationField)
-        bedField = Me.__BuildControl__control41()
+        Dim bedField As BoundField = Me.__BuildControl__control41()
         __ctrl.Add(bedField)
     End Sub
 
